@@ -451,7 +451,7 @@ Public Class EldeVel
                 ' are not repeated when the next record is processed.
                 dza.WriteXml(Path.Combine(dzaStorageLocation, "dza.xml"))
                 dza.Tables.Remove(dtApplicationDetails)
-                dza.Tables.Remove("PhysicalDocuments")
+                If dza.Tables.Contains("PhysicalDocuments") Then dza.Tables.Remove("PhysicalDocuments")
                 dtApplicationDetails.Rows.Remove(datrow1)
 
                 ' Now create a ZIP file with the files in - adapted from sample found on web

@@ -64,8 +64,8 @@ Public Class EldeVelTests
         TestData.CreateSubmissionsDatabase(Catalog & "x", other, "S9", 1, "")
         TestData.AddConfiguration(1, "North planning", Catalog, Folder, False)
         TestData.AddConfiguration(2, "Closed", Catalog & "x", other, True, "Live", False)
-        Vmr.RegisterNewApplication(21, "S1", 2, Now, "VMR-S1")
-        Vmr.RegisterNewApplication(22, "S2", 2, Now, "VMR-S2")
+        Vmr.RegisterNewApplication(21, "S1", 2, Now, Catalog & "-S1")
+        Vmr.RegisterNewApplication(22, "S2", 2, Now, Catalog & "-S2")
 
         Dim statuses As String() = Run()
 
@@ -93,14 +93,14 @@ Public Class EldeVelTests
         Assert.Equal(1, Rows(Catalog & "x", "S9")(0)("Status"))
         Assert.Empty(Directory.GetFiles(Path.Combine(other, "lads")))
 
-        Assert.Equal(2, Vmr.getinfo("VMR-S1").Tables(0).Rows(0)("Status"))
-        Assert.Equal(2, Vmr.getinfo("VMR-S2").Tables(0).Rows(0)("Status"))
+        Assert.Equal(2, Vmr.getinfo(Catalog & "-S1").Tables(0).Rows(0)("Status"))
+        Assert.Equal(2, Vmr.getinfo(Catalog & "-S2").Tables(0).Rows(0)("Status"))
 
         Assert.Equal("Started Processing", statuses.First())
         Assert.Contains("Loading Configuration for : North planning", statuses)
         Assert.Contains("Processing record 2 of 2 (Submission ID:S2)", statuses)
         Assert.Equal("Finished. Processed 2 records", statuses.Last())
-        Assert.Contains("StatusChange:Started Processing", Log("EldeVel.log"))
+        Assert.Contains("StatusChange:Finished. Processed 2 records", Log("EldeVel.log"))
     End Sub
 
     <Fact>
@@ -122,7 +122,7 @@ Public Class EldeVelTests
     <Fact>
     Public Sub StartMonitorRunsFromTheAppSettingsKeysOnItsTimer()
         TestData.CreateSubmissionsDatabase(Catalog, Folder, "S1", 1, "")
-        Vmr.RegisterNewApplication(21, "S1", 2, Now, "VMR-S1")
+        Vmr.RegisterNewApplication(21, "S1", 2, Now, Catalog & "-S1")
         Dim settings As String() = {"DataBaseConnectionString", Servers.ConnectionString(Catalog), "DBTableName", "Submissions", "ISCaptureDB", "False", "AccessDB", "False",
                        "ExpectingScannedDocuments", "True", "SchemaLocation", AppDomain.CurrentDomain.BaseDirectory, "OutputFolder", Path.Combine(Folder, "output"),
                        "LADSDirectory", Path.Combine(Folder, "lads"), "MappedDriveLetter", "P:", "UNCPath", Path.Combine(Folder, "docs"),
@@ -149,8 +149,8 @@ Public Class EldeVelTests
         Dim bcFolder As String = Path.Combine(Folder, "bc")
         TestData.CreateSubmissionsDatabase(Catalog, Folder, "S1", 1, "DC", "S2", 1, "BC")
         TestData.CreateSubmissionsDatabase(Catalog & "bc", bcFolder, "S1", 1, "DC", "S2", 1, "BC")
-        TestData.AddConfiguration(1, "DC capture", Catalog, Folder, False, "IsCaptureDB", True, "CaptureVersion", "DC")
-        TestData.AddConfiguration(2, "BC capture", Catalog & "bc", bcFolder, True, "IsCaptureDB", True, "CaptureVersion", "BC")
+        TestData.AddConfiguration(1, "DC capture", Catalog, Folder, False, "IsCaptureDB", True, "CaptureVersion", "DC", "DBField_ObjectType", "TemplateID")
+        TestData.AddConfiguration(2, "BC capture", Catalog & "bc", bcFolder, True, "IsCaptureDB", True, "CaptureVersion", "BC", "DBField_ObjectType", "TemplateID")
 
         Dim statuses As String() = Run()
 

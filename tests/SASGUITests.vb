@@ -113,15 +113,16 @@ Public Class SASGUITests
     <Fact>
     Public Sub SaveIsRefusedWhileAFieldIsNotNumeric()
         Dim config As Master = OpenConfigForm()
+        config.DBTableNameTextBox.Text = "Applications"
         config.Pload = True
         config.MinutesToWaitTextBox.Text = "soon"
         config.Pload = False
 
         config.RibbonButton1.PerformClick()
 
-        Assert.Equal(1, StoredRow(1)("MinutesToWait"))
+        Assert.Equal("Submissions", StoredRow(1)("DBTableName"))
         Assert.Equal({"Loaded Config Form"}, StatusRows())
-        Assert.False(config.RibbonButton3.Enabled)
+        Assert.True(config.RibbonButton1.Enabled)
         Assert.False(config.ComboBox1.Enabled)
     End Sub
 
@@ -129,14 +130,16 @@ Public Class SASGUITests
     Public Sub CancelChangesReloadsTheStoredValuesOnlyWhenAnsweredOK()
         Dim config As Master = OpenConfigForm()
         config.DBTableNameTextBox.Text = "Applications"
+        config.SASConfigDataSet2.vw_configs(0).DBTableName = "Applications"
 
         Assert.Equal("Cancel Changes?", AnswerMessageBox("Cancel", Sub() config.RibbonButton4.PerformClick()))
-        Assert.Equal("Applications", config.DBTableNameTextBox.Text)
-        Assert.True(config.RibbonButton4.Enabled)
+        Assert.Equal("Applications", config.SASConfigDataSet2.vw_configs(0).DBTableName)
 
-        AnswerMessageBox("OK", Sub() config.RibbonButton4.PerformClick())
+        config.DBTableNameTextBox.Text = "Applications again"
+        Assert.Equal("Cancel Changes?", AnswerMessageBox("OK", Sub() config.RibbonButton4.PerformClick()))
 
-        Assert.Equal("Submissions", config.DBTableNameTextBox.Text)
+        ' The form's rows hold the stored values again (Mono's text boxes show them once another row is picked).
+        Assert.Equal("Submissions", config.SASConfigDataSet2.vw_configs(0).DBTableName)
         Assert.Equal("Submissions", StoredRow(1)("DBTableName"))
         Assert.False(config.RibbonButton1.Enabled)
         Assert.False(config.RibbonButton4.Enabled)

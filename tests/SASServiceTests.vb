@@ -29,16 +29,22 @@ Public Class SASServiceTests
         Assert.Equal(0, installer.ExitCode)
         ' Mono's installutil does not run EventLogInstaller; this is the source it would register.
         Directory.CreateDirectory(Path.Combine(Folder, "eventlog", "QUARORO-SAS2", "QUARORO-SAS2"))
-        Dim service As Process = Run("mono-service", "-l:service.lock """ & Path.Combine(bin, "SAS.exe") & """", Folder)
+        Dim lockFile As String = Path.Combine(Folder, "sas.lock")
+        Run("mono-service", "-l:" & lockFile & " """ & Path.Combine(bin, "SAS.exe") & """", Folder).WaitForExit()
         Dim deadline As Date = Now.AddSeconds(60)
         Do Until EventLogText().Contains("Finished. Processed 1 records") OrElse Now > deadline
             Threading.Thread.Sleep(500)
         Loop
-        Dim running As Boolean = Not service.HasExited
-        Process.Start("kill", File.ReadAllText(Path.Combine(Folder, "service.lock")).Trim()).WaitForExit()
+        Dim service As String = "/proc/" & File.ReadAllText(lockFile).Trim()
+        Dim running As Boolean = Directory.Exists(service)
+        Process.Start("kill", Path.GetFileName(service)).WaitForExit()
+        deadline = Now.AddSeconds(20)
+        Do While Directory.Exists(service) AndAlso Now < deadline
+            Threading.Thread.Sleep(200)
+        Loop
 
         Assert.True(running)
-        Assert.True(service.WaitForExit(20000))
+        Assert.False(Directory.Exists(service))
         Assert.Contains("Started Processing", EventLogText())
         Assert.Contains("Processing record 1 of 1 (Submission ID:S1)", EventLogText())
         Assert.Contains("Finished. Processed 1 records", EventLogText())

@@ -52,7 +52,7 @@ Public Module TestData
     ''' A planning database: each submission has an application-form row (AFIndicator 1) and a
     ''' document row, both pending (Status 1) unless status says otherwise. Document files are
     ''' written under folder/docs and named in the database through the mapped drive P:.
-    ''' For a capture database the application-form row carries the DC flag IS_planningapplication
+    ''' The VMR barcode is catalog-submissionID. For a capture database the application-form row carries the DC flag IS_planningapplication
     ''' = -1 or the BC flag IS_fullplans = -1 (flag), and TemplateID 7, which tbl_objtype maps to "PA".
     ''' </summary>
     Public Sub CreateSubmissionsDatabase(ByVal catalog As String, ByVal folder As String, ByVal ParamArray submissions() As Object)
@@ -77,7 +77,7 @@ Public Module TestData
                     {"ID", id}, {"SubmissionID", submissionID}, {"ObjectType", "Full"}, {"TemplateID", 7}, {"Description", submissionID & " " & document},
                     {"DateSubmitted", "2026-12-01"}, {"DateEntered", "2026-12-02"}, {"AFIndicator", If(document = "form", 1, 0)}, {"Status", status},
                     {"FileName", "P:/" & fileName}, {"DocNo", "D" & id}, {"SheetNo", "1"}, {"RevNo", "A"}, {"DocType", "Plan"}, {"Scale", "1:100"},
-                    {"SiteAddress", "1 High Street"}, {"VMRBarcode", "VMR-" & submissionID},
+                    {"SiteAddress", "1 High Street"}, {"VMRBarcode", catalog & "-" & submissionID},
                     {"IS_planningapplication", If(document = "form" AndAlso flag = "DC", -1, 0)}, {"IS_fullplans", If(document = "form" AndAlso flag = "BC", -1, 0)}}
                 Insert(catalog, "Submissions", values)
                 id += 1

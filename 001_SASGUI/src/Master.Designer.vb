@@ -487,8 +487,8 @@ Partial Class Master
         '
         'Vw_configsBindingSource
         '
-        Me.Vw_configsBindingSource.DataMember = "vw_configs_vw_configsummary"
         Me.Vw_configsBindingSource.DataSource = Me.Vw_configsummaryBindingSource
+        Me.Vw_configsBindingSource.DataMember = "vw_configs_vw_configsummary"
         '
         'Vw_configsTableAdapter
         '
@@ -642,7 +642,7 @@ Partial Class Master
         '
         'ExpectingScannedDocumentsCheckBox
         '
-        Me.ExpectingScannedDocumentsCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.Vw_configsBindingSource, "ExpectingScannedDocuments", True))
+        Me.ExpectingScannedDocumentsCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.Vw_configsBindingSource, "ExpectingScannedDocuments", True))
         Me.ExpectingScannedDocumentsCheckBox.Location = New System.Drawing.Point(540, 85)
         Me.ExpectingScannedDocumentsCheckBox.Name = "ExpectingScannedDocumentsCheckBox"
         Me.ExpectingScannedDocumentsCheckBox.Size = New System.Drawing.Size(35, 24)
@@ -718,7 +718,7 @@ Partial Class Master
         '
         'VerboseCheckBox
         '
-        Me.VerboseCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.Vw_configsBindingSource, "Verbose", True))
+        Me.VerboseCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.Vw_configsBindingSource, "Verbose", True))
         Me.VerboseCheckBox.Location = New System.Drawing.Point(540, 63)
         Me.VerboseCheckBox.Name = "VerboseCheckBox"
         Me.VerboseCheckBox.Size = New System.Drawing.Size(21, 24)
@@ -726,7 +726,7 @@ Partial Class Master
         '
         'IsCaptureDBCheckBox
         '
-        Me.IsCaptureDBCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.Vw_configsBindingSource, "IsCaptureDB", True))
+        Me.IsCaptureDBCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.Vw_configsBindingSource, "IsCaptureDB", True))
         Me.IsCaptureDBCheckBox.Location = New System.Drawing.Point(688, 85)
         Me.IsCaptureDBCheckBox.Name = "IsCaptureDBCheckBox"
         Me.IsCaptureDBCheckBox.Size = New System.Drawing.Size(21, 24)
@@ -734,7 +734,7 @@ Partial Class Master
         '
         'AccessDBCheckBox
         '
-        Me.AccessDBCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.Vw_configsBindingSource, "AccessDB", True))
+        Me.AccessDBCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.Vw_configsBindingSource, "AccessDB", True))
         Me.AccessDBCheckBox.Location = New System.Drawing.Point(540, 107)
         Me.AccessDBCheckBox.Name = "AccessDBCheckBox"
         Me.AccessDBCheckBox.Size = New System.Drawing.Size(20, 24)
@@ -758,7 +758,7 @@ Partial Class Master
         '
         'LiveCheckBox
         '
-        Me.LiveCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("CheckState", Me.Vw_configsBindingSource, "Live", True))
+        Me.LiveCheckBox.DataBindings.Add(New System.Windows.Forms.Binding("Checked", Me.Vw_configsBindingSource, "Live", True))
         Me.LiveCheckBox.Location = New System.Drawing.Point(688, 63)
         Me.LiveCheckBox.Name = "LiveCheckBox"
         Me.LiveCheckBox.Size = New System.Drawing.Size(26, 24)

@@ -791,11 +791,18 @@ Public Class EldeVel
 
     End Sub
 
+    ''' <summary>
+    ''' The host's appSettings as first read. Under Mono, a service's AppDomain loses them once the
+    ''' VMR client has been created, so every later read uses this copy.
+    ''' </summary>
+    Private Shared HostSettings As Specialized.NameValueCollection
+
     Public Shared Function GetConfigurationSetting(ByVal setting As String, ByVal defaultValue As String) As String
         ' returns the default value of the requested setting is not found
         Try
-            If ConfigurationManager.AppSettings(setting) <> "" Then
-                GetConfigurationSetting = ConfigurationManager.AppSettings(setting)
+            If HostSettings Is Nothing Then HostSettings = New Specialized.NameValueCollection(ConfigurationManager.AppSettings)
+            If HostSettings(setting) <> "" Then
+                GetConfigurationSetting = HostSettings(setting)
             Else
                 GetConfigurationSetting = defaultValue
             End If

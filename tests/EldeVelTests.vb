@@ -1,5 +1,3 @@
-Imports ICSharpCode.SharpZipLib.Zip
-
 ''' <summary>
 ''' The EldeVel engine's DZA runs, from Startmonitor2 (configurations in SASConfig) and from
 ''' StartMonitor (appSettings keys), through the SQL Server and VMR stand-ins.

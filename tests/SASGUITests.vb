@@ -1,6 +1,3 @@
-Imports System.Windows.Forms
-Imports SASGUI
-
 ''' <summary>
 ''' SASGUI as its user drives it: the main window opens the configuration form, which reads and
 ''' writes SASConfig through the SQL Server stand-in.

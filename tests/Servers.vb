@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' Starts the SQL Server stand-in (SASConfig loaded from database/SASConfig.sql) and the VMR
 ''' stand-in on their usual ports, 1433 and 9127, as the README does, and stops them after the tests.

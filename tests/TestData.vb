@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' Configurations in SASConfig, and planning and capture databases of the tests' own, with
 ''' documents on disk, for SASGUI and EldeVel to work on.

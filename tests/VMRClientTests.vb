@@ -1,5 +1,3 @@
-Imports EldeVel.VMR_Service
-
 ''' <summary>The VMR SOAP client's three calls and their Async forms, against the VMR stand-in.</summary>
 <Collection("Servers")>
 Public Class VMRClientTests

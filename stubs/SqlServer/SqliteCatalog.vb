@@ -177,16 +177,18 @@ Public Class SqliteCatalog
     Private Shared Sub ReadResultSet(reader As SqliteDataReader, result As StatementResult)
         Dim columnCount As Integer = reader.FieldCount
         Dim declaredTypes(columnCount - 1) As String
+        Dim declaredText(columnCount - 1) As Boolean
         result.ColumnNames = New List(Of String)
         For column As Integer = 0 To columnCount - 1
             result.ColumnNames.Add(reader.GetName(column))
             declaredTypes(column) = reader.GetDataTypeName(column)
+            declaredText(column) = Not String.IsNullOrEmpty(declaredTypes(column)) AndAlso KindOfDeclaredType(declaredTypes(column)) = ColumnKind.Text
         Next
         result.Rows = New List(Of Object())
         While reader.Read()
             Dim values(columnCount - 1) As Object
             For column As Integer = 0 To columnCount - 1
-                values(column) = ReadValue(reader, column, declaredTypes(column))
+                values(column) = ReadValue(reader, column, declaredText(column))
             Next
             result.Rows.Add(values)
         End While
@@ -213,9 +215,9 @@ Public Class SqliteCatalog
     ''' Reads one value. Text columns are read as the stored text where there is one, so that
     ''' declared types such as datetime are not parsed on the way.
     ''' </summary>
-    Private Shared Function ReadValue(reader As SqliteDataReader, column As Integer, declaredType As String) As Object
+    Private Shared Function ReadValue(reader As SqliteDataReader, column As Integer, declaredText As Boolean) As Object
         If reader.IsDBNull(column) Then Return DBNull.Value
-        If Not String.IsNullOrEmpty(declaredType) AndAlso KindOfDeclaredType(declaredType) = ColumnKind.Text Then
+        If declaredText Then
             Try
                 Return reader.GetString(column)
             Catch ex As InvalidCastException

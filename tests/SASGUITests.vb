@@ -75,6 +75,7 @@ Public Class SASGUITests
         config.DBTableNameTextBox.Text = "Applications"
         config.NewStatusValueTextBox.Text = "7"
         config.VerboseCheckBox.Checked = False
+        config.LogDirTextBox.Text = "/var/log/sas"
 
         Assert.True(config.RibbonButton1.Enabled)
         Assert.True(config.RibbonButton4.Enabled)
@@ -88,6 +89,7 @@ Public Class SASGUITests
                 Case "DBTableName" : Assert.Equal("Applications", after(column))
                 Case "NewStatusValue" : Assert.Equal(7, after(column))
                 Case "Verbose" : Assert.Equal(False, after(column))
+                Case "LogDir" : Assert.Equal("/var/log/sas", after(column))
                 Case Else : Assert.Equal(before(column.ColumnName), after(column))
             End Select
         Next
@@ -115,7 +117,7 @@ Public Class SASGUITests
         config.MinutesToWaitTextBox.Text = "soon"
         config.Pload = False
 
-        config.RibbonButton1.PerformClick()
+        Assert.Equal("Save Changes", AnswerMessageBox("OK", Sub() config.RibbonButton1.PerformClick()))
 
         Assert.Equal("Submissions", StoredRow(1)("DBTableName"))
         Assert.Equal({"Loaded Config Form"}, StatusRows())

@@ -33,11 +33,11 @@ Partial Friend Class Master
         'perform error checking
         If Not IsNumeric(MinutesToWaitTextBox.Text) Then
             OK = False
-            Msg = "Number of minutes to wait must be numeric/n"
+            Msg = "Number of minutes to wait must be numeric" & vbCrLf
         End If
         If Not IsNumeric(NewStatusValueTextBox.Text) Then
             OK = False
-            Msg = "New status value must be numeric"
+            Msg = Msg & "New status value must be numeric"
         End If
         ' The last argument is the key of the row to update. It comes from ID_ConfigurationLabel1,
         ' whose text colour matches the background so it stays out of sight.
@@ -51,6 +51,7 @@ Partial Friend Class Master
             myCaller.addStatusRow("Configuration for " & Label2.Text & " changed.")
         Else
             'stop them saving changes until they provide useful information
+            MsgBox(Msg, , "Save Changes")
             RibbonButton3.Enabled = False
         End If
 
@@ -90,14 +91,14 @@ Partial Friend Class Master
     End Sub
 
     ''' <summary>
-    ''' This also handles LogDirTextBox alongside EnableSaveButton but sets the buttons the other
-    ''' way, so the result depends on which handler runs last.
+    ''' This also handles LogDirTextBox alongside EnableSaveButton and sets the buttons the same
+    ''' way, so an edit to the log directory can be saved or cancelled.
     ''' </summary>
     Private Sub dirlog(ByVal sender As Object, ByVal e As System.EventArgs) Handles LogDirTextBox.TextChanged
         If Pload = False Then
-            RibbonButton1.Enabled = False
-            RibbonButton3.Enabled = True
-            RibbonButton4.Enabled = False
+            RibbonButton1.Enabled = True
+            RibbonButton3.Enabled = False
+            RibbonButton4.Enabled = True
         End If
     End Sub
 

@@ -101,20 +101,29 @@ Public Class EldeVelTests
         Assert.Contains("StatusChange:Finished. Processed 2 records", Log("EldeVel.log"))
     End Sub
 
+    ''' <summary>
+    ''' A second configuration whose table is missing fails after the first is packed; the timer
+    ''' still restarts. With one pooled SASConfig connection, a connection left open would make the
+    ''' next configuration's Open time out.
+    ''' </summary>
     <Fact>
     Public Sub Startmonitor2InTimerModeRunsWhenTheTimerFires()
         TestData.CreateSubmissionsDatabase(Catalog, Folder, "S1", 1, "")
         TestData.AddConfiguration(1, "North planning", Catalog, Folder, False)
+        TestData.AddConfiguration(2, "No such table", Catalog & "x", Path.Combine(Folder, "other"), True, "LogDir", Path.Combine(Folder, "logs"))
+        Dim afterError As New Text.RegularExpressions.Regex("Error in main function.*Restarted timer", Text.RegularExpressions.RegexOptions.Singleline)
 
-        Using engine As New EngineDomain(Folder, "Mode", "timer")
+        Using engine As New EngineDomain(Folder, "Mode", "timer", "SASConfigurationDataBaseConnectionString", Servers.ConnectionString("SASConfig") & ";Max Pool Size=1;Connect Timeout=5")
             engine.Start()
             Assert.Empty(LadsFiles(Folder))
-            WaitFor(Function() engine.Statuses().Contains("Finished. Processed 1 records"))
+            WaitFor(Function() File.Exists(Path.Combine(Folder, "logs", "EldeVel.log")) AndAlso afterError.IsMatch(Log("EldeVel.log")))
+            ' Every file zipped has been closed again.
+            File.Open(Path.Combine(Folder, "output", "S1", "dza.xml"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
         End Using
 
         Assert.Equal({"{12-SYS-1}_newapp.dza"}, LadsFiles(Folder))
         Assert.Equal(2, Rows(Catalog, "S1")(0)("Status"))
-        Assert.Contains("Restarted timer", Log("EldeVel.log"))
+        Assert.Matches(afterError, Log("EldeVel.log"))
     End Sub
 
     <Fact>
@@ -140,6 +149,7 @@ Public Class EldeVelTests
         Assert.Equal(3, Rows(Catalog, "S1")(0)("Status"))
         Assert.Equal(FormatDateTime(Now, DateFormat.ShortDate), Rows(Catalog, "S1")(0)("SASDate"))
         Assert.Contains("Error updating VMR webservice", Log("Errors.log"))
+        Assert.Contains("Restarted timer", Log("EldeVel.log"))
     End Sub
 
     <Fact>
@@ -187,6 +197,19 @@ Public Class EldeVelTests
         Assert.Contains("Error adding file ( " & Path.Combine(Folder, "docs") & "/S1-plan.pdf ) into DZA folder - cannot find file", Log("EldeVel.log"))
         Assert.Contains("Error updating VMR webservice", Log("Errors.log"))
         Assert.Equal("Finished. Processed 1 records", statuses.Last())
+    End Sub
+
+    <Fact>
+    Public Sub ARecordWhoseDzaCannotReachTheLadsFolderStaysPending()
+        TestData.CreateSubmissionsDatabase(Catalog, Folder, "S1", 1, "")
+        TestData.AddConfiguration(1, "North planning", Catalog, Folder, False, "LADSDirectory", Path.Combine(Folder, "missing"))
+        Vmr.RegisterNewApplication(21, "S1", 2, Now, Catalog & "-S1")
+
+        Run()
+
+        Assert.Contains("Unable to copy file to " & Path.Combine(Folder, "missing"), Log("EldeVel.log"))
+        Assert.Equal({1, 1}, Rows(Catalog, "S1").Cast(Of DataRow)().Select(Function(row) row("Status")))
+        Assert.Equal(1, Vmr.getinfo(Catalog & "-S1").Tables(0).Rows(0)("Status"))
     End Sub
 
     <Fact>

@@ -104,11 +104,11 @@ Public Class EldeVel
         Me.DatabasesToProcess.Clear()
         daPrimary.SelectCommand = sqlPrimarySQL
         daPrimary.Fill(Me.DatabasesToProcess)
+        DBConn.Close()
 
         If UCase(Mode) = "TIMER" Then
 
             tmrMain.Interval = CInt(ConfigurationManager.AppSettings("MinutesToWait")) * 60000
-            tmrMain.Interval = 61000
             tmrMain.Enabled = True
             AddHandler tmrMain.Elapsed, AddressOf NewTimerElapsedFunction
             tmrMain.Start()
@@ -168,6 +168,7 @@ Public Class EldeVel
 
                     Case Else
                         Me.ProcessActivity("Unrecognised Capture Version specified : " & CaptureVersion)
+                        Continue For
 
                 End Select
 
@@ -224,12 +225,15 @@ Public Class EldeVel
         sqlPrimarySQL.Connection = DBConn
 
         Dim daPrimary As New SqlDataAdapter
+        Me.Configs.Clear()
         daPrimary.SelectCommand = sqlPrimarySQL
         daPrimary.Fill(Me.Configs)
+        DBConn.Close()
 
     End Sub
 
     Public Sub StartMonitor()
+        Mode = "timer"
         Try
             Verbose = ConfigurationManager.AppSettings("Verbose")
         Catch
@@ -305,7 +309,6 @@ Public Class EldeVel
             ProcessActivity("End of start monitor routine. ExtractRecordsSQL:" & ExtractRecordsSQL)
 
             tmrMain.Interval = CInt(ConfigurationManager.AppSettings("MinutesToWait")) * 60000
-            tmrMain.Interval = 61000
             tmrMain.Enabled = True
             AddHandler tmrMain.Elapsed, AddressOf tmrMain_Elapsed
             tmrMain.Start()
@@ -337,6 +340,8 @@ Public Class EldeVel
 
     Private Sub tmrMain_Elapsed(ByVal sender As Object, ByVal e As Timers.ElapsedEventArgs)
         tmrMain.Stop()
+        Dim DBConn As Object = Nothing
+        Dim outputStream As ZipOutputStream = Nothing
 
         Try
 
@@ -362,7 +367,6 @@ Public Class EldeVel
             For intCount = 0 To arrAppFields.Length - 1
                 AddColumn(dtApplicationDetails, arrAppFields(intCount), NewColType.NewColString)
             Next
-            Dim DBConn As Object
 
 
             If AccessDB = True Then
@@ -463,7 +467,6 @@ Public Class EldeVel
                 Dim ZipFileName As String = "{" & AuthorityID & "-" & systemID & "-" & CStr(dr.Item(IDField)) & "}_newapp.dza"
                 Dim ZipFilePathName As String = Path.Combine(LadsStorageLocation, ZipFileName)
 
-                Dim outputStream As ZipOutputStream
                 outputStream = New ZipOutputStream(File.Create(ZipFilePathName))
 
                 ' Compression Level: 0-9
@@ -479,6 +482,7 @@ Public Class EldeVel
                     Dim abyBuffer(strmFile.Length) As Byte
 
                     strmFile.Read(abyBuffer, 0, abyBuffer.Length - 1)
+                    strmFile.Close()
 
                     Dim objZipEntry As New ZipEntry(ZipEntry.CleanName(fl.Name))
                     objZipEntry.DateTime = DateTime.Now
@@ -501,6 +505,7 @@ Public Class EldeVel
                     File.Copy(ZipFilePathName, LadsFileName, True)
                 Catch ex As Exception
                     ProcessActivity("Unable to copy file to " & LadsFileName & ". Error: " & ex.Message)
+                    Continue For
                 End Try
 
 
@@ -558,14 +563,15 @@ Public Class EldeVel
             DBConn.Close()
             DBConn.Dispose()
 
-
+        Catch ex As Exception
+            ProcessActivity("Error in main function: " & ex.Message, True)
+        Finally
             If UCase(Mode) = "TIMER" Then
                 Me.ProcessActivity("Restarted timer @ " & Now.ToString)
                 tmrMain.Start()
             End If
-
-        Catch ex As Exception
-            ProcessActivity("Error in main function: " & ex.Message, True)
+            If DBConn IsNot Nothing Then DBConn.Close()
+            If outputStream IsNot Nothing Then outputStream.Close()
         End Try
 
     End Sub

@@ -22,7 +22,7 @@ Public Class SASServiceTests
         Dim catalog As String = TestData.NewName("Svc")
         TestData.CreateSubmissionsDatabase(catalog, Folder, "S1", 1, "")
         TestData.AddConfiguration(1, "Service planning", catalog, Folder, False)
-        Dim bin As String = Path.Combine(Servers.Root, "003_SAS/src/bin/Debug/net48")
+        Dim bin As String = Path.Combine(Servers.Root, "SAS/bin/Debug/net48")
 
         Dim installer As Process = Run("mono", "/usr/lib/mono/4.5/installutil.exe SAS.exe", bin)
         installer.WaitForExit()

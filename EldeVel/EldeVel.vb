@@ -22,7 +22,7 @@ Public Class EldeVel
     Dim AD_DateEntered As String
     Dim SchemaLocations As String
 
-    Dim stringlist As String
+    Dim AD_ListOfFields As String
     Dim arrList As String()
     Dim OutputFolder As String
     Dim StatusField As String
@@ -141,8 +141,8 @@ Public Class EldeVel
             SchemaLocations = dr.Item("SchemaLocation")
             ProcessActivity("Schema Location: " & SchemaLocations)
 
-            stringlist = dr.Item("ApplicationFieldNamesList")
-            ProcessActivity("List of specific Application field names:" & stringlist)
+            AD_ListOfFields = dr.Item("ApplicationFieldNamesList")
+            ProcessActivity("List of specific Application field names:" & AD_ListOfFields)
             OutputFolder = dr.Item("OutputFolder")
             StatusField = dr.Item("DBField_statusid")
 
@@ -252,8 +252,8 @@ Public Class EldeVel
             SchemaLocations = ConfigurationManager.AppSettings("SchemaLocation")
             ProcessActivity("Schema Location: " & SchemaLocations)
 
-            stringlist = ConfigurationManager.AppSettings("ApplicationFieldNamesList")
-            ProcessActivity("List of specific Application field names:" & stringlist)
+            AD_ListOfFields = ConfigurationManager.AppSettings("ApplicationFieldNamesList")
+            ProcessActivity("List of specific Application field names:" & AD_ListOfFields)
             OutputFolder = ConfigurationManager.AppSettings("OutputFolder")
             StatusField = ConfigurationManager.AppSettings("DBField.statusid")
 
@@ -360,8 +360,8 @@ Public Class EldeVel
             'Populate the ApplicationDetails part of the Dataset (from the RPS database)
 
             dtApplicationDetails.ReadXmlSchema(Path.Combine(SchemaLocations, "ApplicationDetails.xsd"))
-            arrAppFields = Split(stringlist, ",")   ' reflect off this for fields - this could change according to config
-            ProcessActivity("String List: " & stringlist)
+            arrAppFields = Split(AD_ListOfFields, ",")   ' reflect off this for fields - this could change according to config
+            ProcessActivity("String List: " & AD_ListOfFields)
 
             Dim intCount As Integer
             For intCount = 0 To arrAppFields.Length - 1

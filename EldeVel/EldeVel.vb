@@ -93,7 +93,7 @@ Public Class EldeVel
 
         'sql to extract data
         Dim sqlPrimarySQL As SqlClient.SqlCommand     ' load config file based upon selected database
-        Dim DBConn As Object = New SqlClient.SqlConnection
+        Dim DBConn As New SqlConnection
         DBConn.ConnectionString = SASDatabaseString
         DBConn.Open()
         sqlPrimarySQL = New SqlCommand
@@ -217,7 +217,7 @@ Public Class EldeVel
     End Sub
     Private Sub GetConfigurationFromDataBase(ByVal v_DatabaseID As Integer)
         Dim sqlPrimarySQL As System.Data.SqlClient.SqlCommand     ' load config file based upon selected database
-        Dim DBConn As Object = New SqlClient.SqlConnection
+        Dim DBConn As New SqlConnection
         DBConn.ConnectionString = SASDatabaseString
         DBConn.Open()
         sqlPrimarySQL = New System.Data.SqlClient.SqlCommand
@@ -403,8 +403,7 @@ Public Class EldeVel
 
             counter = 1
             For Each dr As DataRow In dtDocsToProcess.Rows
-                Dim tmpCurrentStatus As String = ""
-                tmpCurrentStatus = "Processing record " & counter & " of " & dtDocsToProcess.Rows.Count
+                Dim tmpCurrentStatus As String = "Processing record " & counter & " of " & dtDocsToProcess.Rows.Count
                 Try
                     tmpCurrentStatus = tmpCurrentStatus & " (Submission ID:" & dr.Item(Me.AD_SubmissionID).ToString & ")"
                 Catch
@@ -544,8 +543,7 @@ Public Class EldeVel
                     ProcessActivity("Attempting to connect to:" & VMR_ws.Url, False)
                     Dim RefNo As String = dr.Item(Me.VMRFileIDBarcodeFieldName)
                     ProcessActivity("Attempting to retrieve data for refno:" & RefNo, False)
-                    Dim vmrData As New DataSet
-                    vmrData = VMR_ws.getinfo(RefNo)
+                    Dim vmrData As DataSet = VMR_ws.getinfo(RefNo)
                     Dim ID_Application As Integer = vmrData.Tables(0).Rows(0).Item("ID_Application")
                     Dim ID_Client As Integer = vmrData.Tables(0).Rows(0).Item("ID_Client")
                     Me.ProcessActivity("Attempting to update VMR application to status 2. ID_Application:" & ID_Application & "; ID_Client:" & ID_Client & "")

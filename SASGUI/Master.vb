@@ -90,18 +90,6 @@ Partial Friend Class Master
         End If
     End Sub
 
-    ''' <summary>
-    ''' This also handles LogDirTextBox alongside EnableSaveButton and sets the buttons the same
-    ''' way, so an edit to the log directory can be saved or cancelled.
-    ''' </summary>
-    Private Sub dirlog(ByVal sender As Object, ByVal e As System.EventArgs) Handles LogDirTextBox.TextChanged
-        If Pload = False Then
-            RibbonButton1.Enabled = True
-            RibbonButton3.Enabled = False
-            RibbonButton4.Enabled = True
-        End If
-    End Sub
-
     Private Sub IsCaptureDBCheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IsCaptureDBCheckBox.CheckedChanged
         ' Capture Version can only be edited when Is Capture DB is ticked.
         If IsCaptureDBCheckBox.Checked = False Then
